@@ -1,0 +1,107 @@
+Imports System.IO
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+Imports WindowsApplication1
+
+''' <summary>
+''' Drives frmMain as a user does: a fresh database named in App.pth, the form's controls and
+''' handlers by name, and an answer to each message box it shows.
+''' </summary>
+Public Module Drive
+    Private Const Members As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+
+    ''' <summary>When set, each message is also written to standard output as it is seen.</summary>
+    Public Echo As Boolean
+
+    ''' <summary>
+    ''' A new empty database made from src/Database.sql, named in App.pth where frmMain reads it.
+    ''' </summary>
+    Public Function FreshDatabase() As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), "cm-" & Guid.NewGuid().ToString("N") & ".MDB")
+        Sql(file, IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Database.sql")))
+        IO.File.WriteAllText(Path.Combine(Application.StartupPath, "App.pth"), file)
+        Return file
+    End Function
+
+    ''' <summary>
+    ''' Runs SQL on the database file and gives each row's values.
+    ''' </summary>
+    Public Function Sql(ByVal file As String, ByVal text As String) As List(Of Object())
+        Dim rows As New List(Of Object())
+        Using link As New SqliteConnection("Data Source=" & file)
+            link.Open()
+            Using command As New SqliteCommand(text, link)
+                Using reader As SqliteDataReader = command.ExecuteReader()
+                    Do
+                        While reader.Read()
+                            Dim values(reader.FieldCount - 1) As Object
+                            reader.GetValues(values)
+                            rows.Add(values)
+                        End While
+                    Loop While reader.NextResult()
+                End Using
+            End Using
+        End Using
+        Return rows
+    End Function
+
+    ''' <summary>
+    ''' frmMain shown, so that its Load runs, with each message box answered by reply.
+    ''' </summary>
+    Public Function Started(Optional ByVal reply As String = "OK") As frmMain
+        Dim form As New frmMain
+        Answering(reply, Sub() form.Show())
+        Return form
+    End Function
+
+    Public Function Ctl(Of T)(ByVal form As frmMain, ByVal name As String) As T
+        Return CType(GetType(frmMain).GetProperty(name, Members).GetValue(form, Nothing), T)
+    End Function
+
+    ''' <summary>
+    ''' Calls one of frmMain's own methods by name; a handler gets the form as sender and a new
+    ''' event argument of the type it takes.
+    ''' </summary>
+    Public Sub Run(ByVal form As frmMain, ByVal method As String, ByVal ParamArray args() As Object)
+        Dim found As MethodInfo = GetType(frmMain).GetMethod(method, Members)
+        If args.Length = 0 AndAlso found.GetParameters().Length = 2 Then
+            args = {form, Activator.CreateInstance(found.GetParameters()(1).ParameterType)}
+        End If
+        Try
+            found.Invoke(form, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Runs job, answering each message box it shows with the button named reply (or its only
+    ''' button), and gives the messages in the order they were shown.
+    ''' </summary>
+    Public Function Answering(ByVal reply As String, ByVal job As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim answered As New HashSet(Of Form)
+        Dim timer As New Timer With {.Interval = 30}
+        AddHandler timer.Tick,
+            Sub()
+                For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If open.GetType().Name = "MessageBoxForm" AndAlso open.Visible AndAlso answered.Add(open) Then
+                        Dim text As String = CStr(open.GetType().GetField("msgbox_text", Members).GetValue(open))
+                        seen.Add(text)
+                        If Echo Then Console.WriteLine(text)
+                        Dim buttons As List(Of Button) = open.Controls.OfType(Of Button).ToList()
+                        Dim button As Button = If(buttons.FirstOrDefault(Function(b) b.Text = reply), buttons(0))
+                        open.DialogResult = button.DialogResult
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            job()
+        Finally
+            timer.Dispose()
+        End Try
+        Return seen
+    End Function
+
+End Module
