@@ -24,25 +24,38 @@ Public Module Drive
     End Function
 
     ''' <summary>
-    ''' Runs SQL on the database file and gives each row's values.
+    ''' Runs SQL on the database file, with values for @p0, @p1, ..., and gives each row's values.
     ''' </summary>
-    Public Function Sql(ByVal file As String, ByVal text As String) As List(Of Object())
+    Public Function Sql(ByVal file As String, ByVal text As String, ByVal ParamArray values() As Object) As List(Of Object())
         Dim rows As New List(Of Object())
         Using link As New SqliteConnection("Data Source=" & file)
             link.Open()
             Using command As New SqliteCommand(text, link)
+                For i As Integer = 0 To values.Length - 1
+                    command.Parameters.AddWithValue("@p" & i, values(i))
+                Next
                 Using reader As SqliteDataReader = command.ExecuteReader()
                     Do
                         While reader.Read()
-                            Dim values(reader.FieldCount - 1) As Object
-                            reader.GetValues(values)
-                            rows.Add(values)
+                            Dim row(reader.FieldCount - 1) As Object
+                            reader.GetValues(row)
+                            rows.Add(row)
                         End While
                     Loop While reader.NextResult()
                 End Using
             End Using
         End Using
         Return rows
+    End Function
+
+    ''' <summary>
+    ''' Adds a customer named first and last, with a work phone, to the database; gives its ID.
+    ''' </summary>
+    Public Function AddCustomer(ByVal file As String, ByVal first As String, ByVal last As String) As Long
+        Sql(file, "INSERT INTO CUSTOMER (CustomerName, FirstName, LastName, WorkPhone, Mobile, Address1, PostCode, Email, DOB, Gender, Marital) " &
+            "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10)",
+            first & " " & last, first, last, "0161 " & last.Length, "07700", "1 High St", "AB1 2CD", first & "@example.com", 0, 1, 0)
+        Return CLng(Sql(file, "SELECT max(CustomerID) FROM CUSTOMER")(0)(0))
     End Function
 
     ''' <summary>
@@ -91,7 +104,7 @@ Public Module Drive
                         If Echo Then Console.WriteLine(text)
                         Dim buttons As List(Of Button) = open.Controls.OfType(Of Button).ToList()
                         Dim button As Button = If(buttons.FirstOrDefault(Function(b) b.Text = reply), buttons(0))
-                        open.DialogResult = button.DialogResult
+                        button.PerformClick()
                     End If
                 Next
             End Sub
