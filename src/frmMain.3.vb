@@ -20,6 +20,8 @@ Partial Public Class frmMain
         txtAppDate.Text = ""
         txtAppTime.Text = ""
         txtAppDetails.Text = ""
+        txtProblem.Text = ""
+        txtSolutions.Text = ""
         Me.comboStatus.Text = "In Progress"
         Me.lblAppID.Text = 0
 

@@ -28,6 +28,14 @@ Namespace C1.Win.C1Schedule
         Public Property VisualStyle As UI.VisualStyle
 
         ''' <summary>
+        ''' Mono's month calendar draws no days at some font sizes (seen at 8.25 to 10 points); at 11
+        ''' points it draws them, in about the calendar's designed size.
+        ''' </summary>
+        Public Sub New()
+            Font = New Drawing.Font(Drawing.FontFamily.GenericSansSerif, 11.0!)
+        End Sub
+
+        ''' <summary>
         ''' Raised when a date is picked.
         ''' </summary>
         Public Shadows Event Click As EventHandler
