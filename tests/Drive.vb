@@ -88,6 +88,20 @@ Public Module Drive
     End Sub
 
     ''' <summary>
+    ''' Runs Tests.exe as a child process (see Child) on the database that App.pth names; gives its
+    ''' exit code, 0 where the job ended the program, and the messages it showed.
+    ''' </summary>
+    Public Function InChild(ByVal reply As String, ByVal ParamArray steps() As String) As Tuple(Of Integer, String())
+        Dim start As New ProcessStartInfo("mono", "Tests.exe " & reply & " " & String.Join(" ", steps)) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
+        Using child As Process = Process.Start(start)
+            Dim output As String = child.StandardOutput.ReadToEnd()
+            child.WaitForExit()
+            Return Tuple.Create(child.ExitCode, output.Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries))
+        End Using
+    End Function
+
+    ''' <summary>
     ''' Runs job, answering each message box it shows with the button named reply (or its only
     ''' button), and gives the messages in the order they were shown.
     ''' </summary>
