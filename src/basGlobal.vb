@@ -76,10 +76,10 @@ Module basGlobal
 
       If Len(Trim$(Manual_Bak_Name)) = 0 Then
         Backup_File = Application.StartupPath & "\Backup\" & Todate & ".001"
-        Backup_File_Exc = "C:\" & Todate & ".001"
+        Backup_File_Exc = System.IO.Path.GetTempPath() & Todate & ".001"
       Else
         Backup_File = Trim$(Manual_Bak_Name)
-        Backup_File_Exc = "C:\" & System.IO.Path.GetFileName(Manual_Bak_Name)
+        Backup_File_Exc = System.IO.Path.GetTempPath() & System.IO.Path.GetFileName(Manual_Bak_Name)
       End If
       ' Nothing happens when FileToCopy is missing; otherwise it is deleted after being copied to
       ' Source_File and to the backup.
@@ -96,21 +96,21 @@ Module basGlobal
     End Try
   End Sub
   Function Restore_Database(ByVal FileToRestore As String) As Boolean
-    Dim ii As Integer
-    Dim Filename, ReplaceFileTo, Path As String
+    Dim Filename, ReplaceFileTo, Path, Staged As String
     Try
       CloseConnection()
       'Lay ve ten File
-      ii = InStrRev(FileToRestore, "\")
-      Filename = Mid$(FileToRestore, ii + 1)
-      ReplaceFileTo = "C:\" & Filename
+      Filename = System.IO.Path.GetFileName(FileToRestore)
+      ReplaceFileTo = System.IO.Path.GetTempPath() & Filename
+      Staged = System.IO.Path.GetTempPath() & "Info.MDB"
       'Lay duong dan cua file du lieu
       Path = DataPath
       System.IO.File.Copy(FileToRestore, ReplaceFileTo, True)
-      ' Move throws if c:\Info.MDB already exists, and the staged copy is then left in C:\.
-      System.IO.File.Move(ReplaceFileTo, "c:\Info.MDB")
-      System.IO.File.Copy("c:\Info.MDB", Path, True)
-      System.IO.File.Delete("c:\Info.MDB")
+      ' Move throws if Info.MDB already exists in the temporary folder, and the staged copy is
+      ' then left there.
+      System.IO.File.Move(ReplaceFileTo, Staged)
+      System.IO.File.Copy(Staged, Path, True)
+      System.IO.File.Delete(Staged)
       Restore_Database = True
     Catch ex As Exception
       Restore_Database = False

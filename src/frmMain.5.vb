@@ -286,7 +286,7 @@ Partial Public Class frmMain
             Dim BackupPath As String
             BackupPath = DataPath
             Dim DatabaseName As String
-            DatabaseName = "C:\Info.MDB"
+            DatabaseName = System.IO.Path.GetTempPath() & "Info.MDB"
             CheckFolderExists()
 
             'Using common dialog for backup location
@@ -353,7 +353,7 @@ Partial Public Class frmMain
     Private Sub CheckFolderExists()
         Try
             Dim f As DirectoryInfo
-            f = New DirectoryInfo(AppPath & "Backup")
+            f = New DirectoryInfo(AppPath & "\Backup")
             If f.Exists Then
 
             Else

@@ -13,6 +13,9 @@ Public Module Drive
     ''' <summary>When set, each message is also written to standard output as it is seen.</summary>
     Public Echo As Boolean
 
+    ''' <summary>The file that a file dialog is given; with none, the dialog is cancelled.</summary>
+    Public Pick As String
+
     ''' <summary>
     ''' A new empty database made from src/Database.sql, named in App.pth where frmMain reads it.
     ''' </summary>
@@ -103,7 +106,7 @@ Public Module Drive
 
     ''' <summary>
     ''' Runs job, answering each message box it shows with the button named reply (or its only
-    ''' button), and gives the messages in the order they were shown.
+    ''' button) and each file dialog with Pick, and gives the messages in the order they were shown.
     ''' </summary>
     Public Function Answering(ByVal reply As String, ByVal job As Action) As List(Of String)
         Dim seen As New List(Of String)
@@ -119,6 +122,11 @@ Public Module Drive
                         Dim buttons As List(Of Button) = open.Controls.OfType(Of Button).ToList()
                         Dim button As Button = If(buttons.FirstOrDefault(Function(b) b.Text = reply), buttons(0))
                         button.PerformClick()
+                    ElseIf open.GetType().Name = "DialogForm" AndAlso open.Visible AndAlso answered.Add(open) Then
+                        Dim dialog As Object = open.GetType().GetField("owner", Members).GetValue(open)
+                        CType(GetType(FileDialog).GetField("fileNameComboBox", Members).GetValue(dialog), ComboBox).Text = Pick
+                        Dim button As String = If(Pick Is Nothing, "cancelButton", "openSaveButton")
+                        CType(GetType(FileDialog).GetField(button, Members).GetValue(dialog), Button).PerformClick()
                     End If
                 Next
             End Sub
