@@ -47,8 +47,7 @@ Public Class CustomerTests
         Sql(file, "UPDATE CUSTOMER SET DOB = @p0, Gender = 0, Marital = 1, Title = 'Dr' WHERE CustomerID = @p1", New Date(1980, 5, 17).ToOADate(), id)
         Sql(file, "INSERT INTO APPOINTMENT (CustomerID, AppName, AppStatus, AppDate) VALUES (@p0, 'Call back', 1, 0)", id)
         Dim form As frmMain = Started()
-        Ctl(Of ListView)(form, "ListViewCustomer").Items(0).Selected = True
-        Run(form, "ListViewCustomer_DoubleClick")
+        OpenCustomer(form, "Anna Smith")
         Assert.Equal(CStr(id), Ctl(Of Label)(form, "lblCustomerID").Text)
         Assert.Equal("Dr", Ctl(Of ComboBox)(form, "ComboTitle").Text)
         Assert.Equal("Smith", Ctl(Of TextBox)(form, "txtSurname").Text)
@@ -65,8 +64,7 @@ Public Class CustomerTests
         Dim file As String = FreshDatabase()
         AddCustomer(file, "Anna", "Smith")
         Dim form As frmMain = Started()
-        Ctl(Of ListView)(form, "ListViewCustomer").Items(0).Selected = True
-        Run(form, "ListViewCustomer_DoubleClick")
+        OpenCustomer(form, "Anna Smith")
         Run(form, "CmdNew_Click")
         Assert.Equal("0", Ctl(Of Label)(form, "lblCustomerID").Text)
         Assert.Equal("", Ctl(Of TextBox)(form, "txtFirstName").Text)
@@ -112,8 +110,7 @@ Public Class CustomerTests
         Assert.Equal({1L, 1L}, {CLng(saved(23)), CLng(saved(24))})
         Assert.Equal({"Siobhan O'Brien"}, Rows(form))
 
-        Ctl(Of ListView)(form, "ListViewCustomer").Items(0).Selected = True
-        Run(form, "ListViewCustomer_DoubleClick")
+        OpenCustomer(form, "Siobhan O'Brien")
         Ctl(Of TextBox)(form, "txtMobile").Text = "07700 9"
         Ctl(Of ComboBox)(form, "ComboGender").Text = "Male"
         Run(form, "cmdSaveClose_Click")
@@ -128,8 +125,7 @@ Public Class CustomerTests
         Dim id As Long = AddCustomer(file, "Anna", "Smith")
         Sql(file, "INSERT INTO APPOINTMENT (CustomerID, AppName, AppStatus, AppDate) VALUES (@p0, 'Call back', 1, 0)", id)
         Dim form As frmMain = Started()
-        Ctl(Of ListView)(form, "ListViewCustomer").Items(0).Selected = True
-        Run(form, "ListViewCustomer_DoubleClick")
+        OpenCustomer(form, "Anna Smith")
         Answering("No", Sub() Run(form, "cmdRemove_Click"))
         Assert.Equal(1L, Sql(file, "SELECT count(*) FROM CUSTOMER")(0)(0))
         Dim asked As List(Of String) = Answering("Yes", Sub() Run(form, "cmdRemove_Click"))

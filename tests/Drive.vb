@@ -70,6 +70,12 @@ Public Module Drive
         Return form
     End Function
 
+    ''' <summary>Double-clicks the customer of that name in the customer list.</summary>
+    Public Sub OpenCustomer(ByVal form As frmMain, ByVal name As String)
+        Ctl(Of ListView)(form, "ListViewCustomer").FindItemWithText(name).Selected = True
+        Run(form, "ListViewCustomer_DoubleClick")
+    End Sub
+
     Public Function Ctl(Of T)(ByVal form As frmMain, ByVal name As String) As T
         Return CType(GetType(frmMain).GetProperty(name, Members).GetValue(form, Nothing), T)
     End Function

@@ -7,8 +7,7 @@ Public Class NoteTests
     Private Shared Function Opened(ByVal file As String, ByRef id As Long) As frmMain
         id = AddCustomer(file, "Anna", "Smith")
         Dim form As frmMain = Started()
-        Ctl(Of ListView)(form, "ListViewCustomer").FindItemWithText("Anna Smith").Selected = True
-        Run(form, "ListViewCustomer_DoubleClick")
+        OpenCustomer(form, "Anna Smith")
         Ctl(Of TabControl)(form, "C1DockingTab1").SelectedIndex = 2
         Return form
     End Function
