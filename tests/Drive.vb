@@ -61,6 +61,17 @@ Public Module Drive
         Return CLng(Sql(file, "SELECT max(CustomerID) FROM CUSTOMER")(0)(0))
     End Function
 
+    ''' <summary>Adds a note of that name, status and day, at 10:30, to the customer of that ID.</summary>
+    Public Sub AddNote(ByVal file As String, ByVal id As Long, ByVal name As String, ByVal status As Integer, ByVal day As Date)
+        Sql(file, "INSERT INTO APPOINTMENT (CustomerID, AppName, AppStatus, AppDate, AppTime, AppDetails, AppProblem, AppSolution) " &
+            "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)", id, name, status, day.ToOADate(), "10:30:00", name & " details", name & " problem", name & " solution")
+    End Sub
+
+    ''' <summary>Whether each of the four save buttons (customer and note, Save and Save &amp; Close) is enabled.</summary>
+    Public Function SavingAllowed(ByVal form As frmMain) As Boolean()
+        Return {"CmdSave", "cmdSaveClose", "cmdAppSave", "cmdAppSaveClose"}.Select(Function(n) Ctl(Of Button)(form, n).Enabled).ToArray()
+    End Function
+
     ''' <summary>
     ''' frmMain shown, so that its Load runs, with each message box answered by reply.
     ''' </summary>

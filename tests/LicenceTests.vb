@@ -5,12 +5,6 @@ Imports WindowsApplication1
 ''' </summary>
 Public Class LicenceTests
 
-    Private Shared ReadOnly Saves As String() = {"CmdSave", "cmdSaveClose", "cmdAppSave", "cmdAppSaveClose"}
-
-    Private Shared Function SavingAllowed(ByVal form As frmMain) As Boolean()
-        Return Saves.Select(Function(n) Ctl(Of Button)(form, n).Enabled).ToArray()
-    End Function
-
     <Fact>
     Public Sub Demo_WithMoreThan10Customers_DisablesTheSaveButtons()
         Dim file As String = FreshDatabase()

@@ -12,11 +12,6 @@ Public Class NoteTests
         Return form
     End Function
 
-    Private Shared Sub AddNote(ByVal file As String, ByVal id As Long, ByVal name As String, ByVal status As Integer, ByVal day As Date)
-        Sql(file, "INSERT INTO APPOINTMENT (CustomerID, AppName, AppStatus, AppDate, AppTime, AppDetails, AppProblem, AppSolution) " &
-            "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)", id, name, status, day.ToOADate(), "10:30:00", name & " details", name & " problem", name & " solution")
-    End Sub
-
     Private Shared Function Listed(ByVal form As frmMain) As String()
         Return Ctl(Of ListView)(form, "ListViewApp").Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
     End Function

@@ -13,9 +13,7 @@ Public Class StartTests
         Assert.DoesNotContain(Ctl(Of TabPage)(form, "c1pageAbout"), tabs.TabPages.Cast(Of TabPage))
         Assert.Equal(0, tabs.SelectedIndex)
         Assert.Matches("^[0-9A-F]{8}$", Ctl(Of TextBox)(form, "txtSerialNo").Text)
-        For Each save As String In {"CmdSave", "cmdSaveClose", "cmdAppSave", "cmdAppSaveClose"}
-            Assert.True(Ctl(Of Button)(form, save).Enabled, save)
-        Next
+        Assert.Equal({True, True, True, True}, SavingAllowed(form))
         form.Hide()
     End Sub
 

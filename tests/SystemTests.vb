@@ -68,7 +68,7 @@ Public Class SystemTests
     Public Sub EraseAllData_AfterYesEmptiesTheTablesAndEndsTheProgram_NoChangesNothing()
         Dim file As String = FreshDatabase()
         Dim id As Long = AddCustomer(file, "Anna", "Smith")
-        Sql(file, "INSERT INTO APPOINTMENT (CustomerID, AppName) VALUES (@p0, 'Call')", id)
+        AddNote(file, id, "Call", 1, Date.Today)
         Sql(file, "INSERT INTO ACCOUNT (LoginName, LoginPassword) VALUES ('admin', 'secret')")
         Dim form As frmMain = Started()
         Assert.Equal({"Remove all data! Are you sure?"}, Answering("No", Sub() Run(form, "C1CmdErase_Click")))
