@@ -67,7 +67,7 @@ Module basGlobal
     End Try
 
   End Function
-  Sub Replace_Database(ByVal FileToCopy As String, ByVal Source_File As String, ByVal Manual_Bak_Name As String)
+  Function Replace_Database(ByVal FileToCopy As String, ByVal Source_File As String, ByVal Manual_Bak_Name As String) As Boolean
     Dim Backup_File, Backup_File_Exc, Todate As String
     Try
       'Ten file theo ngay hien tai
@@ -90,11 +90,12 @@ Module basGlobal
         System.IO.File.Delete(Backup_File_Exc)
         System.IO.File.Delete(FileToCopy)
       End If
-
+      Replace_Database = True
     Catch ex As Exception
+      Replace_Database = False
       MsgBox(ex.Message)
     End Try
-  End Sub
+  End Function
   Function Restore_Database(ByVal FileToRestore As String) As Boolean
     Dim Filename, ReplaceFileTo, Path, Staged As String
     Try
@@ -105,9 +106,10 @@ Module basGlobal
       Staged = System.IO.Path.GetTempPath() & "Info.MDB"
       'Lay duong dan cua file du lieu
       Path = DataPath
+      ' Move throws if Info.MDB already exists in the temporary folder, as a restore that failed
+      ' after it leaves it, so that copy goes first.
+      System.IO.File.Delete(Staged)
       System.IO.File.Copy(FileToRestore, ReplaceFileTo, True)
-      ' Move throws if Info.MDB already exists in the temporary folder, and the staged copy is
-      ' then left there.
       System.IO.File.Move(ReplaceFileTo, Staged)
       System.IO.File.Copy(Staged, Path, True)
       System.IO.File.Delete(Staged)

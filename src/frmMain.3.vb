@@ -37,10 +37,14 @@ Partial Public Class frmMain
             MsgBox("Pelase create a customer account first.", MsgBoxStyle.Information)
             Exit Sub
         End If
-        Save_Appointment_Data()
-        ' Reloads with option 0, which shows every note whatever chkHide says. The reload also
-        ' blanks the input fields.
-        Refresh_Customer_Appointment(0)
+        Try
+            Save_Appointment_Data()
+            ' Reloads with option 0, which shows every note whatever chkHide says. The reload also
+            ' blanks the input fields, so a note that fails to save keeps them.
+            Refresh_Customer_Appointment(0)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub Save_Appointment_Data()
@@ -70,8 +74,8 @@ Partial Public Class frmMain
                 .AppDate = Nothing
             Else
                 Dim tempdate As Date
-                ' The text is parsed with the current culture's date order, and the calendar
-                ' writes dd/MM/yyyy.
+                ' The text is parsed with the current culture's date order, in which the calendar
+                ' writes it.
                 tempdate = CDate(Format(Me.txtAppDate.Text, ""))
                 ' Stored as an OLE Automation day count, where 0 is 30/12/1899. For example, 1
                 ' January 2000 is 36526.
@@ -157,6 +161,8 @@ Partial Public Class frmMain
                                 Appointment_Data(5) = "Waiting for Details"
                             Case "4"
                                 Appointment_Data(5) = "Completed"
+                            Case Else
+                                Appointment_Data(5) = ""
                         End Select
 
                         ' Option 0 shows every note. Option 1 shows notes dated today or later.
@@ -207,7 +213,7 @@ Partial Public Class frmMain
                                 'Completed Only
 
                                 If (Appointment_Data(5) = "Completed") Then
-                                    Appointment_Data(1) = Date.FromOADate(tempDate)
+                                    Appointment_Data(1) = If(tempDate = 0, "", CStr(Date.FromOADate(tempDate)))
                                     Appointment_Data(2) = ContactNoteRecordset.Fields("AppDetails").Value.ToString
                                     Appointment_Data(3) = ContactNoteRecordset.Fields("AppID").Value.ToString
                                     Appointment_Data(4) = ContactNoteRecordset.Fields("AppTime").Value.ToString
@@ -231,7 +237,7 @@ Partial Public Class frmMain
                                 End If
                             Case 5
                                 If (Appointment_Data(5) <> "Completed") Then
-                                    Appointment_Data(1) = Date.FromOADate(tempDate)
+                                    Appointment_Data(1) = If(tempDate = 0, "", CStr(Date.FromOADate(tempDate)))
                                     Appointment_Data(2) = ContactNoteRecordset.Fields("AppDetails").Value.ToString
                                     Appointment_Data(3) = ContactNoteRecordset.Fields("AppID").Value.ToString
                                     Appointment_Data(4) = ContactNoteRecordset.Fields("AppTime").Value.ToString
@@ -269,9 +275,13 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        Save_Appointment_Data()
-        Refresh_Customer_Appointment(0)
-        C1DockingTab1.SelectedIndex = 0
+        Try
+            Save_Appointment_Data()
+            Refresh_Customer_Appointment(0)
+            C1DockingTab1.SelectedIndex = 0
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub cmdAppRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAppRemove.Click
@@ -364,12 +374,12 @@ Partial Public Class frmMain
         Dim selectedDates() As Date = Me.C1Calendar1.SelectedDates
         Dim i As Integer
         i = 0
-        ' Written as dd/MM/yyyy. Save_Appointment_Data parses it back with the culture's date
-        ' order.
-        Me.txtAppDate.Text = Format(selectedDates(i).Date, "dd/MM/yyyy")
-        ' In "dd/MM/yyyy hh:mm:ss", characters 1 to 10 are the date and 11 is a space, so starting
-        ' at 12 leaves only "hh:mm:ss". The hour is 12-hour with no AM/PM marker.
-        Me.txtAppTime.Text = Mid(Format(Date.Now, "dd/MM/yyyy hh:mm:ss"), 12, 17)
+        ' Written as the culture's short date (dd/MM/yyyy in a day-first culture), the order in
+        ' which Save_Appointment_Data parses it back.
+        Me.txtAppDate.Text = Format(selectedDates(i).Date, "Short Date")
+        ' In "dd/MM/yyyy HH:mm:ss", characters 1 to 10 are the date and 11 is a space, so starting
+        ' at 12 leaves only "HH:mm:ss", on the 24-hour clock.
+        Me.txtAppTime.Text = Mid(Format(Date.Now, "dd/MM/yyyy HH:mm:ss"), 12, 17)
 
     End Sub
 

@@ -52,9 +52,10 @@ Partial Public Class frmMain
                             txtContract.Text = .Fields("Contract").Value.ToString
                             txtContractStatus.Text = .Fields("ContractStatus").Value.ToString
                             'Personal
-                            Curr_DOB = .Fields("DOB").Value
+                            ' An empty date of birth reads as "", shown blank as 0 is.
+                            Curr_DOB = .Fields("DOB").Value.ToString
                             Select Case Curr_DOB
-                                Case 0 : DateTimeDOB.Text = ""
+                                Case "", 0 : DateTimeDOB.Text = ""
                                 Case Else : DateTimeDOB.Text = Date.FromOADate(Curr_DOB)
                             End Select
                             txtDetailNote.Text = .Fields("Details").Value.ToString
@@ -109,6 +110,7 @@ Partial Public Class frmMain
             Else
                 MsgBox("Please create a password before logoff. No account information found.", MsgBoxStyle.Information)
             End If
+            .Customer_RS.Close()
         End With
         Customer_Class = Nothing
     End Sub
@@ -138,6 +140,7 @@ Partial Public Class frmMain
                 Else
                     MsgBox("No account information found. Please set up a new account", MsgBoxStyle.Information)
                 End If
+                .Customer_RS.Close()
             End With
             Customer_Class = Nothing
         Catch ex As Exception
@@ -314,10 +317,12 @@ Partial Public Class frmMain
             End Select
 
             If Backup_Click_On_Cancel = False Then
+                ' An Info.MDB left in the temporary folder by a backup or restore that failed
+                ' would make the compact fail, so it goes first.
+                System.IO.File.Delete(DatabaseName)
                 If Not Compact_Database(BackupPath, DatabaseName) Then
                     MsgBox("Backup Database failed! Please contact customer service.", MsgBoxStyle.Critical)
-                Else
-                    Replace_Database(DatabaseName, BackupPath, FileName)
+                ElseIf Replace_Database(DatabaseName, BackupPath, FileName) Then
                     MsgBox("Backup the Database successfully!", MsgBoxStyle.Information, "Program need to RESTART!")
                 End If
             End If
@@ -341,6 +346,8 @@ Partial Public Class frmMain
                     End
                 Else
                     MsgBox("Can't restore Database!", MsgBoxStyle.Information, "Houston! We have a problem ...")
+                    ' Restore_Database closed the connection first, so it opens again.
+                    OpenConnection()
                 End If
             End If
         End With

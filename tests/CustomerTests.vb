@@ -56,6 +56,12 @@ Public Class CustomerTests
         Assert.Equal("Married", Ctl(Of ComboBox)(form, "ComboMarital").Text)
         Assert.Equal("Call back", Ctl(Of ListView)(form, "ListViewApp").Items(0).Text)
         Assert.Equal(1, Ctl(Of TabControl)(form, "C1DockingTab1").SelectedIndex)
+
+        Sql(file, "UPDATE CUSTOMER SET DOB = NULL WHERE CustomerID = @p0", AddCustomer(file, "Bob", "Jones"))
+        Run(form, "cmdReset_Click")
+        Assert.Empty(Answering("OK", Sub() OpenCustomer(form, "Bob Jones")))
+        Assert.Equal("Single", Ctl(Of ComboBox)(form, "ComboMarital").Text)
+        Assert.Empty(Ctl(Of ListView)(form, "ListViewApp").Items)
         form.Hide()
     End Sub
 

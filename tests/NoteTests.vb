@@ -58,6 +58,10 @@ Public Class NoteTests
         Dim form As frmMain = Opened(file, id)
         Run(form, "cmdAppNew_Click")
         Ctl(Of Control)(form, "txtAppName").Text = "Call"
+        Ctl(Of Control)(form, "txtAppDate").Text = "31/31/2026"
+        Assert.Equal({"Conversion from string ""31/31/2026"" to type 'Date' is not valid."}, Answering("OK", Sub() Run(form, "cmdAppSave_Click")))
+        Assert.Empty(Sql(file, "SELECT * FROM APPOINTMENT"))
+        Assert.Equal("Call", Ctl(Of Control)(form, "txtAppName").Text)
         Ctl(Of Control)(form, "txtAppDate").Text = "02/01/2026"
         Ctl(Of Control)(form, "txtAppTime").Text = "09:15:00"
         Ctl(Of Control)(form, "txtAppDetails").Text = "It's broken"
@@ -91,15 +95,36 @@ Public Class NoteTests
     End Sub
 
     <Fact>
-    Public Sub PickADate_WritesTheDayAsDdMMyyyyAndTheTime()
+    Public Sub PickADate_WritesTheDayAsDdMMyyyyAndTheTime_AMonthFirstCultureSavesTheSameDayAndAnAfternoonTime()
         Dim file As String = FreshDatabase()
         Dim id As Long
         Dim form As frmMain = Opened(file, id)
         Dim calendar As MonthCalendar = Ctl(Of MonthCalendar)(form, "C1Calendar1")
         calendar.SetDate(New Date(2026, 3, 7))
-        GetType(MonthCalendar).GetMethod("OnDateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(calendar, {New DateRangeEventArgs(calendar.SelectionStart, calendar.SelectionEnd)})
+        Dim pick As Action = Sub() GetType(MonthCalendar).GetMethod("OnDateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(calendar, {New DateRangeEventArgs(calendar.SelectionStart, calendar.SelectionEnd)})
+        pick()
         Assert.Equal("07/03/2026", Ctl(Of Control)(form, "txtAppDate").Text)
-        Assert.Matches("^[01][0-9]:[0-5][0-9]:[0-5][0-9]$", Ctl(Of Control)(form, "txtAppTime").Text)
+        Assert.Matches("^([01][0-9]|2[0-3]):[0-5][0-9]:[0-5][0-9]$", Ctl(Of Control)(form, "txtAppTime").Text)
+
+        ' en-US, in a time zone where it is now 14:00 to 14:59.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim zone As String = Environment.GetEnvironmentVariable("TZ")
+        Dim offset As Integer = 14 - Date.UtcNow.Hour
+        Environment.SetEnvironmentVariable("TZ", "Etc/GMT" & If(offset < 0, "+", "-") & Math.Abs(offset))
+        TimeZoneInfo.ClearCachedData()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            pick()
+            Ctl(Of Control)(form, "txtAppName").Text = "Call"
+            Run(form, "cmdAppSave_Click")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            Environment.SetEnvironmentVariable("TZ", zone)
+            TimeZoneInfo.ClearCachedData()
+        End Try
+        Dim saved As Object() = Sql(file, "SELECT AppDate, AppTime FROM APPOINTMENT").Single()
+        Assert.Equal(New Date(2026, 3, 7).ToOADate(), CDbl(saved(0)))
+        Assert.Matches("^1[45]:[0-5][0-9]:[0-5][0-9]$", CStr(saved(1)))
         form.Hide()
     End Sub
 
@@ -150,6 +175,10 @@ Public Class NoteTests
         Assert.Equal({"TodayDone", "FutureOpen"}, Listed(form))
         hide.Checked = False
         Assert.Equal({"PastDone", "PastOpen", "TodayDone", "FutureOpen"}, Listed(form))
+        AddNote(file, id, "LaterDone", 4, Date.Today)
+        AddNote(file, id, "NoStatus", 0, Date.Today)
+        complete.Checked = True
+        Assert.Equal({"PastDone", "TodayDone", "LaterDone"}, Listed(form))
         form.Hide()
     End Sub
 

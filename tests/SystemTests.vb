@@ -20,6 +20,7 @@ Public Class SystemTests
         AddCustomer(file, "Anna", "Smith")
         Dim folder As String = Path.Combine(Application.StartupPath, "Backup")
         If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        IO.File.WriteAllText(Path.Combine(Path.GetTempPath(), "Info.MDB"), "left by a backup that failed")
         Dim form As frmMain = Started()
         Assert.Equal({"Automatic Backup?", "Backup the Database successfully!"}, Answering("Yes", Sub() Run(form, "C1CmdBackup_Click")))
         Dim copy As String = Path.Combine(folder, Date.Today.ToString("ddMMyy") & ".001")
@@ -56,10 +57,23 @@ Public Class SystemTests
         IO.File.Move(backup, chosen)
         Dim file As String = FreshDatabase()
         AddCustomer(file, "Anna", "Smith")
+        Dim form As frmMain = Started()
+        Dim failing As String = Path.Combine(Path.GetTempPath(), "failing.001")
+        IO.File.Copy(chosen, failing, True)
+        Pick = failing
+        Try
+            Assert.Equal("Can't restore Database!", Answering("OK", Sub() Run(form, "C1CmdRestore_Click")).Last())
+        Finally
+            Pick = Nothing
+        End Try
+        Assert.Empty(Answering("OK", Sub() Run(form, "cmdReset_Click")))
+        Assert.Equal("Anna Smith", Ctl(Of ListView)(form, "ListViewCustomer").Items.Cast(Of ListViewItem).Single().Text)
+        form.Hide()
+        IO.File.WriteAllText(Path.Combine(Path.GetTempPath(), "Info.MDB"), "left by a restore that failed")
         Dim result = InChild("OK", "Pick=" & chosen, "C1CmdRestore_Click")
         Assert.Equal(0, result.Item1)
         Assert.StartsWith("Restore Database successfully!", result.Item2.Single())
-        Dim form As frmMain = Started()
+        form = Started()
         Assert.Equal("Restored Person", Ctl(Of ListView)(form, "ListViewCustomer").Items.Cast(Of ListViewItem).Single().Text)
         form.Hide()
     End Sub
