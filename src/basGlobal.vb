@@ -97,21 +97,19 @@ Module basGlobal
     End Try
   End Function
   Function Restore_Database(ByVal FileToRestore As String) As Boolean
-    Dim Filename, ReplaceFileTo, Path, Staged As String
+    Dim Filename, ReplaceFileTo, Staged As String
     Try
       CloseConnection()
       'Lay ve ten File
       Filename = System.IO.Path.GetFileName(FileToRestore)
       ReplaceFileTo = System.IO.Path.GetTempPath() & Filename
       Staged = System.IO.Path.GetTempPath() & "Info.MDB"
-      'Lay duong dan cua file du lieu
-      Path = DataPath
       ' Move throws if Info.MDB already exists in the temporary folder, as a restore that failed
       ' after it leaves it, so that copy goes first.
       System.IO.File.Delete(Staged)
       System.IO.File.Copy(FileToRestore, ReplaceFileTo, True)
       System.IO.File.Move(ReplaceFileTo, Staged)
-      System.IO.File.Copy(Staged, Path, True)
+      System.IO.File.Copy(Staged, DataPath, True)
       System.IO.File.Delete(Staged)
       Restore_Database = True
     Catch ex As Exception

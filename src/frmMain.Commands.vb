@@ -126,7 +126,6 @@ Partial Public Class frmMain
     ''' showing the new password field.
     ''' </summary>
     Private Sub C1CmdEdit_Click(ByVal sender As System.Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles C1CmdEdit.Click
-        Dim num As Integer = 0
         Try
             Customer_Class = New Customer_c
             With Customer_Class
@@ -155,7 +154,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub C1CmdNew_Click(ByVal sender As System.Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles C1CmdNew.Click
-        Dim num As Integer = 0
         Try
             Hide_Header_Logo()
 
@@ -179,7 +177,6 @@ Partial Public Class frmMain
     ''' already True, so the empty Case True branch skips a second reload.
     ''' </summary>
     Private Sub chkComplete_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkComplete.CheckedChanged
-        Dim itmX As Boolean = True
         Select Case chkComplete.Checked
             Case True
                 chkNotComplete.Checked = False
@@ -204,7 +201,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub chkNotComplete_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkNotComplete.CheckedChanged
-        Dim itmX As Boolean = True
         Select Case chkNotComplete.Checked
             Case True
                 chkComplete.Checked = False
@@ -286,8 +282,6 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub Backup_Data()
         Try
-            Dim BackupPath As String
-            BackupPath = DataPath
             Dim DatabaseName As String
             DatabaseName = System.IO.Path.GetTempPath() & "Info.MDB"
             CheckFolderExists()
@@ -320,9 +314,9 @@ Partial Public Class frmMain
                 ' An Info.MDB left in the temporary folder by a backup or restore that failed
                 ' would make the compact fail, so it goes first.
                 System.IO.File.Delete(DatabaseName)
-                If Not Compact_Database(BackupPath, DatabaseName) Then
+                If Not Compact_Database(DataPath, DatabaseName) Then
                     MsgBox("Backup Database failed! Please contact customer service.", MsgBoxStyle.Critical)
-                ElseIf Replace_Database(DatabaseName, BackupPath, FileName) Then
+                ElseIf Replace_Database(DatabaseName, DataPath, FileName) Then
                     MsgBox("Backup the Database successfully!", MsgBoxStyle.Information, "Program need to RESTART!")
                 End If
             End If

@@ -52,8 +52,8 @@ Partial Public Class frmMain
         With basDesc.Appointment_Class
             ' CLng throws on empty or non-numeric label text, so both ID labels must always hold a
             ' number.
-            .CustomerID = CLng(Format(Me.lblCustomerID.Text, ""))
-            .AppID = CLng(Format(Me.lblAppID.Text, ""))
+            .CustomerID = CLng(Me.lblCustomerID.Text)
+            .AppID = CLng(Me.lblAppID.Text)
             .AppName = Trim(Me.txtAppName.Text)
             ' Only these four texts set AppStatus. Any other combo text leaves it as the new
             ' object had it.
@@ -76,7 +76,7 @@ Partial Public Class frmMain
                 Dim tempdate As Date
                 ' The text is parsed with the current culture's date order, in which the calendar
                 ' writes it.
-                tempdate = CDate(Format(Me.txtAppDate.Text, ""))
+                tempdate = CDate(Me.txtAppDate.Text)
                 ' Stored as an OLE Automation day count, where 0 is 30/12/1899. For example, 1
                 ' January 2000 is 36526.
                 .AppDate = tempdate.ToOADate
@@ -133,7 +133,7 @@ Partial Public Class frmMain
             Me.ListViewApp.Items.Clear()
             basDesc.Appointment_Class = New WindowsApplication1.Appointment_c
             With basDesc.Appointment_Class
-                .CustomerID = CLng(Format(Me.lblCustomerID.Text, ""))
+                .CustomerID = CLng(Me.lblCustomerID.Text)
                 ' The object's Appointment_RS holds every note for this customer ID.
                 .GetData()
                 'look for all data from this CustomerID
@@ -285,18 +285,17 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdAppRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAppRemove.Click
-        Dim Can_check As Boolean = True
         Try
 
             Dim App_ID As Integer
 
             ' A value of 0 or less means no saved note is selected, and nothing is removed.
-            App_ID = CLng(Format(Me.lblAppID.Text, ""))
+            App_ID = CLng(Me.lblAppID.Text)
             If App_ID > 0 Then
                 'update the data to the record
                 basDesc.Appointment_Class = New WindowsApplication1.Appointment_c
                 With basDesc.Appointment_Class
-                    .CustomerID = CLng(Format(Me.lblCustomerID.Text, ""))
+                    .CustomerID = CLng(Me.lblCustomerID.Text)
                     .AppID = App_ID
                     .RemoveData()
                     MsgBox("Contact Note removed successfully.")
@@ -319,11 +318,11 @@ Partial Public Class frmMain
 
 
         ' This runs even when removal failed or had nothing to remove, so the list is always
-        ' reloaded. Can_check is True, so the second case is the checked state and loads option 1.
+        ' reloaded.
         Select Case chkHide.Checked
             Case False
                 Refresh_Customer_Appointment(0)
-            Case Can_check
+            Case True
                 Refresh_Customer_Appointment(1)
 
         End Select
@@ -332,15 +331,12 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub chkHide_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkHide.CheckedChanged
-        Dim Can_check As Boolean = True
-
-
         ' An unchecked box shows all notes (option 0). A checked box shows notes dated today or
         ' later (option 1).
         Select Case chkHide.Checked
             Case False
                 Refresh_Customer_Appointment(0)
-            Case Can_check
+            Case True
                 Refresh_Customer_Appointment(1)
 
         End Select
@@ -372,14 +368,11 @@ Partial Public Class frmMain
         ' text.
         On Error Resume Next
         Dim selectedDates() As Date = Me.C1Calendar1.SelectedDates
-        Dim i As Integer
-        i = 0
         ' Written as the culture's short date (dd/MM/yyyy in a day-first culture), the order in
         ' which Save_Appointment_Data parses it back.
-        Me.txtAppDate.Text = Format(selectedDates(i).Date, "Short Date")
-        ' In "dd/MM/yyyy HH:mm:ss", characters 1 to 10 are the date and 11 is a space, so starting
-        ' at 12 leaves only "HH:mm:ss", on the 24-hour clock.
-        Me.txtAppTime.Text = Mid(Format(Date.Now, "dd/MM/yyyy HH:mm:ss"), 12, 17)
+        Me.txtAppDate.Text = Format(selectedDates(0).Date, "Short Date")
+        ' The time now, on the 24-hour clock.
+        Me.txtAppTime.Text = Format(Date.Now, "HH:mm:ss")
 
     End Sub
 

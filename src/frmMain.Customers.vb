@@ -59,7 +59,7 @@ Partial Public Class frmMain
                     '------- Save Customer & Contract Details --------------
                     Customer_Class = New Customer_c
                     With Customer_Class
-                        .CustomerID = Format(Me.lblCustomerID.Text)
+                        .CustomerID = Me.lblCustomerID.Text
                         .Title = Trim(Me.ComboTitle.Text)
                         .CustomerName = Trim(Me.txtFirstName.Text) & " " & Trim(Me.txtSurname.Text)
                         .FirstName = Trim(Me.txtFirstName.Text)
@@ -91,7 +91,7 @@ Partial Public Class frmMain
                         If intDOBLen = 0 Then
                             .DOB = 0.0#
                         Else
-                            dtmDate = Format(Me.DateTimeDOB.Text)
+                            dtmDate = Me.DateTimeDOB.Text
                             .DOB = dtmDate.ToOADate 'save as double value
                         End If
 
@@ -187,7 +187,7 @@ Partial Public Class frmMain
             If Len(Trim(Me.lblCustomerID.Text)) > 0 Then
                 ' If the label does not hold a number, this conversion throws and the Catch below
                 ' shows the message.
-                lngCustomerID = Format(Me.lblCustomerID.Text)
+                lngCustomerID = Me.lblCustomerID.Text
                 If lngCustomerID > 0 Then
                     strPrompt = "Remove customer - " & Trim(Me.txtSurname.Text) & ", " & Trim(Me.txtFirstName.Text) & ". That will remove all notes under this customer. Are you sure?"
                     intReply = MsgBox(strPrompt, MsgBoxStyle.YesNo)
