@@ -192,8 +192,7 @@ Partial Public Class frmMain
                     strPrompt = "Remove customer - " & Trim(Me.txtSurname.Text) & ", " & Trim(Me.txtFirstName.Text) & ". That will remove all notes under this customer. Are you sure?"
                     intReply = MsgBox(strPrompt, MsgBoxStyle.YesNo)
                     Select Case intReply
-                        ' 6 is the value MsgBox returns for Yes.
-                        Case 6 'Yes
+                        Case vbYes
                             'Remove the customer
                             Customer_Class = New Customer_c
                             With Customer_Class
