@@ -67,7 +67,7 @@ Module basGlobal
     End Try
 
   End Function
-  Function Replace_Database(ByVal FileToCopy As String, ByVal Source_File As String, ByVal Manual_Bak_Name As String) As Boolean
+  Function Replace_Database(ByVal FileToCopy As String, ByVal Database_File As String, ByVal Manual_Bak_Name As String) As Boolean
     Dim Backup_File, Backup_File_Exc, Todate As String
     Try
       'Ten file theo ngay hien tai
@@ -82,9 +82,9 @@ Module basGlobal
         Backup_File_Exc = System.IO.Path.GetTempPath() & System.IO.Path.GetFileName(Manual_Bak_Name)
       End If
       ' Nothing happens when FileToCopy is missing; otherwise it is deleted after being copied to
-      ' Source_File and to the backup.
+      ' Database_File and to the backup.
       If System.IO.File.Exists(FileToCopy) Then
-        System.IO.File.Copy(FileToCopy, Source_File, True)
+        System.IO.File.Copy(FileToCopy, Database_File, True)
         System.IO.File.Copy(FileToCopy, Backup_File_Exc, True)
         System.IO.File.Copy(Backup_File_Exc, Backup_File, True)
         System.IO.File.Delete(Backup_File_Exc)

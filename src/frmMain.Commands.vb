@@ -15,14 +15,14 @@ Partial Public Class frmMain
             ' Marital and gender below are only set for stored codes "0" and "1". Any other code
             ' leaves what the controls hold after this reset.
             Reset_Emp_Data()
-            Dim itmX As String
+            Dim Customer_ID As String
             Dim Curr_Marital, Curr_DOB As String
 
-            itmX = ListViewCustomer.SelectedItems(0).SubItems(5).Text
-            If Not itmX Is Nothing Then
+            Customer_ID = ListViewCustomer.SelectedItems(0).SubItems(5).Text
+            If Not Customer_ID Is Nothing Then
                 Customer_Class = New Customer_c
                 With Customer_Class
-                    .CustomerID = itmX
+                    .CustomerID = Customer_ID
                     .Get_Data_RS()
                     With .Customer_RS
                         ' With no row for this ID, the fields stay as reset, but the view still
@@ -231,8 +231,8 @@ Partial Public Class frmMain
             Case 0
                 ' All three name fields blank counts as no customer loaded.
                 If Trim(txtFirstName.Text) = "" And Trim(txtSurname.Text) = "" And Trim(txtMiddleName.Text) = "" Then
-                    Dim T As Integer = MsgBox("Do you want to add new record?", MsgBoxStyle.YesNo)
-                    Select Case T
+                    Dim Reply As Integer = MsgBox("Do you want to add new record?", MsgBoxStyle.YesNo)
+                    Select Case Reply
                         Case vbYes
                             Reset_Emp_Data()
                             ' "0" in lblCustomerID marks a customer that has not been saved. The
@@ -244,10 +244,10 @@ Partial Public Class frmMain
                     End Select
                 End If
             Case 1
-                Dim itmX As String = Trim(lblCustomerID.Text)
+                Dim Customer_ID As String = Trim(lblCustomerID.Text)
                 ' With no customer loaded, the appointment list is emptied rather than showing the
                 ' previous customer's appointments.
-                If itmX = "0" Then
+                If Customer_ID = "0" Then
                     Reset_Appointment()
                     ListViewApp.Items.Clear()
                 Else
@@ -256,8 +256,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub C1CmdErase_Click(ByVal sender As System.Object, ByVal e As C1.Win.C1Command.ClickEventArgs) Handles C1CmdErase.Click
-        Dim T As Integer = MsgBox("Remove all data! Are you sure?", MsgBoxStyle.YesNo, "Last chance ...")
-        Select Case T
+        Dim Reply As Integer = MsgBox("Remove all data! Are you sure?", MsgBoxStyle.YesNo, "Last chance ...")
+        Select Case Reply
             Case vbYes
                 ' After a successful erase the process ends, and the user is told to restart. On
                 ' failure it keeps running on the open connection.
@@ -288,8 +288,8 @@ Partial Public Class frmMain
 
             'Using common dialog for backup location
             Dim FileName As String = ""
-            Dim T As Integer = MsgBox("Automatic Backup?", MsgBoxStyle.YesNo)
-            Select Case T
+            Dim Reply As Integer = MsgBox("Automatic Backup?", MsgBoxStyle.YesNo)
+            Select Case Reply
                 Case vbYes
                     ' Backup_Click_On_Cancel is a form field, so every branch sets it before the
                     ' check below. Otherwise a cancel from an earlier backup would carry over.

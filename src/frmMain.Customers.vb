@@ -130,7 +130,7 @@ Partial Public Class frmMain
     Private Sub Refresh_List_View()
         Dim itmList As ListViewItem
         ' Seven slots fill seven columns, in this order, with Email last at index 6.
-        Dim listView(6) As String
+        Dim Customer_Data(6) As String
 
         Try
             ListViewCustomer.Items.Clear()
@@ -143,15 +143,15 @@ Partial Public Class frmMain
                         Do While Not .EOF
                             ' A DBNull field turns into an empty string through ToString, so null
                             ' columns show as blank cells.
-                            listView(0) = .Fields("CustomerName").Value.ToString
-                            listView(1) = .Fields("WorkPhone").Value.ToString
-                            listView(2) = .Fields("Mobile").Value.ToString
-                            listView(3) = .Fields("Address1").Value.ToString
-                            listView(4) = .Fields("PostCode").Value.ToString
-                            listView(5) = .Fields("CustomerID").Value.ToString
-                            listView(6) = .Fields("Email").Value.ToString
+                            Customer_Data(0) = .Fields("CustomerName").Value.ToString
+                            Customer_Data(1) = .Fields("WorkPhone").Value.ToString
+                            Customer_Data(2) = .Fields("Mobile").Value.ToString
+                            Customer_Data(3) = .Fields("Address1").Value.ToString
+                            Customer_Data(4) = .Fields("PostCode").Value.ToString
+                            Customer_Data(5) = .Fields("CustomerID").Value.ToString
+                            Customer_Data(6) = .Fields("Email").Value.ToString
 
-                            itmList = New ListViewItem(listView)
+                            itmList = New ListViewItem(Customer_Data)
                             ListViewCustomer.Items.Add(itmList)
                             .MoveNext()
                         Loop
@@ -238,7 +238,7 @@ Partial Public Class frmMain
         Dim itmList As ListViewItem
         ' Only six slots are filled here, so search results carry no Email column, unlike the full
         ' list.
-        Dim listView(5) As String
+        Dim Customer_Data(5) As String
 
         Try
             ' An empty search string leaves the current list untouched; Reset is what brings back
@@ -255,13 +255,13 @@ Partial Public Class frmMain
                     With .Customer_RS
                         If Not .EOF Then
                             Do While Not .EOF
-                                listView(0) = .Fields("CustomerName").Value.ToString
-                                listView(1) = .Fields("WorkPhone").Value.ToString
-                                listView(2) = .Fields("Mobile").Value.ToString
-                                listView(3) = .Fields("Address1").Value.ToString
-                                listView(4) = .Fields("PostCode").Value.ToString
-                                listView(5) = .Fields("CustomerID").Value.ToString
-                                itmList = New ListViewItem(listView)
+                                Customer_Data(0) = .Fields("CustomerName").Value.ToString
+                                Customer_Data(1) = .Fields("WorkPhone").Value.ToString
+                                Customer_Data(2) = .Fields("Mobile").Value.ToString
+                                Customer_Data(3) = .Fields("Address1").Value.ToString
+                                Customer_Data(4) = .Fields("PostCode").Value.ToString
+                                Customer_Data(5) = .Fields("CustomerID").Value.ToString
+                                itmList = New ListViewItem(Customer_Data)
                                 ListViewCustomer.Items.Add(itmList)
                                 .MoveNext()
                             Loop
@@ -482,9 +482,9 @@ Partial Public Class frmMain
     ''' One button serves three modes, chosen by its caption: "Save Login", "Login" or "Edit Login".
     ''' </summary>
     Private Sub cmdLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogin.Click
-        ' blnLogin is read back after Check_Login_RS. 1 is taken as a match, and any other value,
+        ' intLogin is read back after Check_Login_RS. 1 is taken as a match, and any other value,
         ' including this starting 0, as no match.
-        Dim blnLogin As Integer = 0
+        Dim intLogin As Integer = 0
         Try
             Customer_Class = New Customer_c
             Select Case Trim(Me.cmdLogin.Text)
@@ -494,8 +494,8 @@ Partial Public Class frmMain
                     With Customer_Class
                         .LoginName = Trim(Me.txtLoginName.Text)
                         .LoginPassword = Trim(Me.txtPassword.Text)
-                        .Check_Login_RS(blnLogin)
-                        Select Case blnLogin
+                        .Check_Login_RS(intLogin)
+                        Select Case intLogin
                             Case 1
                                 MsgBox("Account Information already exists. Please try again.")
                                 Me.txtLoginName.Text = ""
@@ -512,8 +512,8 @@ Partial Public Class frmMain
                     With Customer_Class
                         .LoginName = Trim(Me.txtLoginName.Text)
                         .LoginPassword = Trim(Me.txtPassword.Text)
-                        .Check_Login_RS(blnLogin)
-                        Select Case blnLogin
+                        .Check_Login_RS(intLogin)
+                        Select Case intLogin
                             Case 1
                                 ' Only a successful login re-enables the tabs that CheckLoginInfo
                                 ' disabled.
@@ -542,8 +542,8 @@ Partial Public Class frmMain
                                     'Check if correct old password entered
                                     .LoginName = Trim(Me.txtLoginName.Text)
                                     .LoginPassword = Trim(Me.txtPassword.Text)
-                                    .Check_Login_RS(blnLogin)
-                                    Select Case blnLogin
+                                    .Check_Login_RS(intLogin)
+                                    Select Case intLogin
                                         Case 1 'True
                                             'Replace the old password with the new one
                                             .LoginPassword = Trim(Me.txtPassword.Text)
